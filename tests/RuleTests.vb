@@ -62,12 +62,19 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub HexAndDecimalViewsStayEmptyUnlessEnabled()
+    Public Sub EachNumberViewShowsOnlyWhenEnabled()
         Connect()
+        Form.chkEnableHex.Checked = True
         PeerSends(AscW("H"c))
         Pump(Function() Form.txtASC.Text = "H")
-        Assert.Equal("H", Form.txtASC.Text)
-        Assert.Equal("", Form.txtHEX.Text & Form.txtDEC.Text)
+        Assert.Equal("48 ", Form.txtHEX.Text)
+        Assert.Equal("", Form.txtDEC.Text)
+        Form.chkEnableHex.Checked = False
+        Form.chkEnableDEC.Checked = True
+        PeerSends(AscW("i"c))
+        Pump(Function() Form.txtASC.Text = "Hi")
+        Assert.Equal("48 ", Form.txtHEX.Text)
+        Assert.Equal("105 ", Form.txtDEC.Text)
     End Sub
 
     <Fact>
@@ -75,11 +82,11 @@ Public Class RuleTests
         Connect()
         Form.chkEnableHex.Checked = True
         Form.chkEnableDEC.Checked = True
-        PeerSends(&HFF)
+        PeerSends(&H80)
         Pump(Function() Form.txtHEX.Text <> "")
-        Assert.Equal("FF ", Form.txtHEX.Text)
-        Assert.Equal("255 ", Form.txtDEC.Text)
-        Assert.Equal(ChrW(&HFF), Form.txtASC.Text)
+        Assert.Equal("80 ", Form.txtHEX.Text)
+        Assert.Equal("128 ", Form.txtDEC.Text)
+        Assert.Equal("€", Form.txtASC.Text)
     End Sub
 
     <Fact>
