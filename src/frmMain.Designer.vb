@@ -184,6 +184,7 @@ Partial Class frmMain
         '
         'cmbHex
         '
+        Me.cmbHex.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbHex.FormattingEnabled = True
         Me.cmbHex.Location = New System.Drawing.Point(543, 542)
         Me.cmbHex.Name = "cmbHex"
@@ -192,6 +193,7 @@ Partial Class frmMain
         '
         'cmbDec
         '
+        Me.cmbDec.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbDec.FormattingEnabled = True
         Me.cmbDec.Location = New System.Drawing.Point(543, 576)
         Me.cmbDec.Name = "cmbDec"

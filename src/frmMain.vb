@@ -51,7 +51,8 @@ Public Class frmMain
         ' reads: the booleans as "True"/"False", index 3 as the COM item text and index 4 as the
         ' baud list index.
         ConfigText = chkSendType.Checked & vbCr & chkSendCRLF.Checked & vbCr & chkAutoScanPorts.Checked & vbCr & cmbCOM.SelectedItem & vbCr & cmbBaud.SelectedIndex & vbCr & chkEnableTYpe.Checked & vbCr & chkEchoTyped.Checked & vbCr & chkEnableHex.Checked & vbCr & chkEnableDEC.Checked
-        SaveTextToFile(ConfigText, FileName)
+        Dim ErrInfo As String = ""
+        If Not SaveTextToFile(ConfigText, FileName, ErrInfo) Then lblStatusMsg.Text = ErrInfo
     End Sub
 
     Sub LoadValues()
@@ -150,7 +151,7 @@ ErrorHandler:
         AllValid = False
         SaveConfig()
     End Sub
-    Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
+    Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
         Dim objReader As System.IO.StreamWriter
         Try
@@ -196,18 +197,23 @@ ErrorHandler:
             ' left out of the ASCII view, but the HEX and DEC views still show it.
             If Not (Asc(PrevChar) = 10 And Asc(Got) = 10) Then
                 txtASC.AppendText(Got)
+            Else
+                txtASC.AppendText(Mid(Got, 2))
             End If
 
             txtASC.ScrollToCaret()
-            If chkEnableDEC.Checked Then
-                ' Only the first character of each received chunk is shown here. A line feed
-                ' appears as "10 " in DEC and "A " in HEX.
-                txtDEC.AppendText(Asc(Comin) & " ")
-            End If
-            If chkEnableHex.Checked Then
-                txtHEX.AppendText(Hex(Asc(Comin)) & " ")
-            End If
-            PrevChar = CChar(Got)
+            For Each Ch As Char In Comin
+                If chkEnableDEC.Checked Then
+                    ' Each character of the received chunk is shown here. A line feed appears as
+                    ' "10 " in DEC and "A " in HEX.
+                    txtDEC.AppendText(Asc(Ch) & " ")
+                End If
+                If chkEnableHex.Checked Then
+                    txtHEX.AppendText(Hex(Asc(Ch)) & " ")
+                End If
+            Next
+            ' The last character received, which the next chunk's first character is compared with.
+            PrevChar = Got.Chars(Got.Length - 1)
         End If
     End Sub
     Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click

@@ -78,10 +78,10 @@ Public Class JobTests
         Form.chkEnableHex.Checked = True
         Form.chkEnableDEC.Checked = True
         PeerSends(AscW("H"c), AscW("i"c))
-        Pump(Function() Form.txtASC.Text = "Hi")
+        Pump(Function() Form.txtHEX.Text = "48 69 ")
         Assert.Equal("Hi", Form.txtASC.Text)
-        Assert.Equal("48 ", Form.txtHEX.Text)
-        Assert.Equal("72 ", Form.txtDEC.Text)
+        Assert.Equal("48 69 ", Form.txtHEX.Text)
+        Assert.Equal("72 105 ", Form.txtDEC.Text)
     End Sub
 
     <Fact>
@@ -122,6 +122,10 @@ Public Class JobTests
         Form.cmbDec.SelectedItem = 128
         Form.btnSendDec.PerformClick()
         Assert.Equal(ChrW(&HFF) & ChrW(&H80), Arrived(2))
+        ' A value typed in the box sends the byte that the box shows.
+        Type(Form.cmbHex, "41")
+        Form.btnSendHex.PerformClick()
+        Assert.Equal(ChrW(Convert.ToInt32(Form.cmbHex.Text, 16)), Arrived(1))
     End Sub
 
     <Fact>

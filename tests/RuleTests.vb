@@ -59,6 +59,14 @@ Public Class RuleTests
         Assert.Equal(vbLf, Form.txtASC.Text)
         Assert.Equal("A A ", Form.txtHEX.Text)
         Assert.Equal("10 10 ", Form.txtDEC.Text)
+        ' In chunks of more than one byte, only a line feed that follows the last one is left out.
+        PeerSends(10, AscW("a"c))
+        Pump(Function() Form.txtHEX.Text = "A A A 61 ")
+        PeerSends(10, AscW("b"c), 10)
+        Pump(Function() Form.txtHEX.Text = "A A A 61 A 62 A ")
+        PeerSends(10, AscW("c"c))
+        Pump(Function() Form.txtHEX.Text = "A A A 61 A 62 A A 63 ")
+        Assert.Equal(vbLf & "a" & vbLf & "b" & vbLf & "c", Form.txtASC.Text)
     End Sub
 
     <Fact>
