@@ -4,7 +4,7 @@ Public Class frmMain
     ''' the config file supplied one. StartupDone stops the CheckedChanged handlers from saving
     ''' while Load is still setting the boxes.
     ''' </summary>
-    Dim Got As String, Comin As String, OutTemp As String, ConfigText As String, SavedPort As String = "PORT", StartupDone As Boolean = False
+    Dim Got As String, OutTemp As String, ConfigText As String, SavedPort As String = "PORT", StartupDone As Boolean = False
     Dim FileName As String = Application.StartupPath & "\config.stc"
     Dim CharCount As Integer
     Dim PrevChar As Char
@@ -169,12 +169,11 @@ ErrorHandler:
     End Function
 
     Private Sub CM1_OnComm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CM1.OnComm
-        Comin = CStr(CM1.Input)
+        Got = CM1.Input
 
         ' From here on, a failing statement is skipped and the handler carries on with the next
         ' one.
         On Error Resume Next
-        Got = Comin
 
         ' In VB an empty string equals Nothing, so an event that brought no data is ignored.
         If Not Got = Nothing Then
@@ -202,7 +201,7 @@ ErrorHandler:
             End If
 
             txtASC.ScrollToCaret()
-            For Each Ch As Char In Comin
+            For Each Ch As Char In Got
                 If chkEnableDEC.Checked Then
                     ' Each character of the received chunk is shown here. A line feed appears as
                     ' "10 " in DEC and "A " in HEX.
@@ -270,19 +269,15 @@ ErrorHandler:
         End If
     End Sub
     Private Sub btnSendHex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendHex.Click
-        Dim ASCHEX As String
-        ' The list index equals the byte value, for example index 65 ("41") sends Chr(65).
-        ASCHEX = Chr(cmbHex.SelectedIndex)
         If CM1.PortOpen Then
-            CM1.Output = ASCHEX
+            ' The list index equals the byte value, for example index 65 ("41") sends Chr(65).
+            CM1.Output = Chr(cmbHex.SelectedIndex)
         End If
     End Sub
 
     Private Sub btnSendDec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendDec.Click
-        Dim ASCDEC As String
-        ASCDEC = Chr(cmbDec.SelectedIndex)
         If CM1.PortOpen Then
-            CM1.Output = ASCDEC
+            CM1.Output = Chr(cmbDec.SelectedIndex)
         End If
     End Sub
     Private Sub btnDTRon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDTRon.Click
@@ -393,11 +388,9 @@ ErrorHandler:
     End Sub
 
     Private Sub btnSendClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendClipboard.Click
-        Dim AVariable As String
         If Clipboard.ContainsText Then
-            AVariable = Clipboard.GetText
             If CM1.PortOpen Then
-                CM1.Output = AVariable
+                CM1.Output = Clipboard.GetText
             End If
         End If
     End Sub
