@@ -234,8 +234,8 @@ ErrorHandler:
                 btnConnect.Text = "Disconnect"
                 btnConnect.Enabled = True
                 Beep()
-                cmbCOM.Enabled = 0
-                cmbBaud.Enabled = 0
+                cmbCOM.Enabled = False
+                cmbBaud.Enabled = False
                 btnDTRon.Enabled = True
                 btnRTSon.Enabled = True
                 ' Saving here stores the port and baud that just connected.
@@ -254,8 +254,8 @@ ErrorHandler:
             If CM1.PortOpen = False Then
                 lblStatusMsg.Text = "Disconnected"
                 btnConnect.Text = "Connect"
-                cmbCOM.Enabled = 1
-                cmbBaud.Enabled = 1
+                cmbCOM.Enabled = True
+                cmbBaud.Enabled = True
                 btnDTRon.Enabled = False
                 btnRTSon.Enabled = False
                 Beep()
