@@ -201,16 +201,19 @@ ErrorHandler:
             End If
 
             txtASC.ScrollToCaret()
+            Dim DecText As String = "", HexText As String = ""
             For Each Ch As Char In Got
-                If chkEnableDEC.Checked Then
-                    ' Each character of the received chunk is shown here. A line feed appears as
-                    ' "10 " in DEC and "A " in HEX.
-                    txtDEC.AppendText(Asc(Ch) & " ")
-                End If
-                If chkEnableHex.Checked Then
-                    txtHEX.AppendText(Hex(Asc(Ch)) & " ")
-                End If
+                DecText &= Asc(Ch) & " "
+                HexText &= Hex(Asc(Ch)) & " "
             Next
+            If chkEnableDEC.Checked Then
+                ' Each character of the received chunk is shown here, in one append. A line feed
+                ' appears as "10 " in DEC and "A " in HEX.
+                txtDEC.AppendText(DecText)
+            End If
+            If chkEnableHex.Checked Then
+                txtHEX.AppendText(HexText)
+            End If
             ' The last character received, which the next chunk's first character is compared with.
             PrevChar = Got.Chars(Got.Length - 1)
         End If
